@@ -129,7 +129,7 @@ Public Class ATEAList : Inherits List(Of ATEA)
                         If final.Count <> Nothing Then
 
                             'if there is a name then the basic rl functions are in limbo regardless.
-                            Dim app As String = final(0).Trim(CType("""", Char))
+                            Dim app As String = final(0).Trim.Trim(CType("""", Char))
 
                             Try
                                 Dim arguements As String = final(1).TrimStart("/")

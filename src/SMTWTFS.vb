@@ -305,6 +305,14 @@ Public Class SMTWTFS
     End Sub
 
     ''' <summary>
+    ''' The seven "time,flag" fields that ATEAList.SaveToFile writes and Open reads, Sunday first and
+    ''' separated by "|".
+    ''' </summary>
+    Public Overrides Function ToString() As String
+        Return sunday & "," & esunday & "|" & monday & "," & emonday & "|" & tuesday & "," & etuesday & "|" & wednesday & "," & ewednesday & "|" & thursday & "," & ethursday & "|" & friday & "," & efriday & "|" & saturday & "," & esaturday
+    End Function
+
+    ''' <summary>
     ''' Writes a StartTimes block indented by two tabs, with a Time and an Enabled element per day
     ''' from Sunday to Saturday. Each value sits on its own tab-indented line, so a reader must trim
     ''' surrounding whitespace and newlines from the element text.
