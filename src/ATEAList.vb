@@ -124,15 +124,16 @@ Public Class ATEAList : Inherits List(Of ATEA)
 
                         ' take out the start, the "".
                         line = line.Substring(("start """" """).Length - 1)
-                        ' Arguments follow the "/" that makeBatch writes before them.
-                        Dim final As String() = line.Split("/")
+                        ' Arguments follow the closing quote, space and "/" that makeBatch writes
+                        ' before them, so a "/" in the path or in the arguments is kept.
+                        Dim final As String() = line.Split({""" /"}, 2, StringSplitOptions.None)
                         If final.Count <> Nothing Then
 
                             'if there is a name then the basic rl functions are in limbo regardless.
                             Dim app As String = final(0).Trim.Trim(CType("""", Char))
 
                             Try
-                                Dim arguements As String = final(1).TrimStart("/")
+                                Dim arguements As String = final(1)
                                 Dim time As New SMTWTFS
                                 Dim tempP As New ATEA(app, True, arguements, time, True)
 
@@ -199,8 +200,8 @@ Public Class ATEAList : Inherits List(Of ATEA)
                     If p._arguements <> "" Then
                         file.WriteLine("echo ""starting " & p._shortName & """")
                         ' The empty "" is the window title for start, so the quoted path is taken
-                        ' as the program. The "/" before the arguments is what loadBatch splits
-                        ' on.
+                        ' as the program. The quote, space and "/" before the arguments are what
+                        ' loadBatch splits on.
                         file.WriteLine("start """" """ + p._application + """ /" + p._arguements)
                     Else
                         file.WriteLine("echo ""starting " & p._shortName & """")
