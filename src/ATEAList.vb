@@ -214,14 +214,13 @@ Public Class ATEAList : Inherits List(Of ATEA)
             file.WriteLine("EXIT")
             file.Close()
 
+            ' Stores the written size so loadBatch accepts only this exact file.
+            My.Settings.batchFileSize = CInt(My.Computer.FileSystem.GetFileInfo(fileName).Length)
+            My.Settings.Save()
         Catch
-            'nothing
+            ' A batch that could not be written keeps the size of the last complete one.
         End Try
 
-
-        ' Stores the written size so loadBatch accepts only this exact file.
-        My.Settings.batchFileSize = CInt(My.Computer.FileSystem.GetFileInfo(fileName).Length)
-        My.Settings.Save()
         GC.Collect()
         MemoryManagement.FlushMemory()
     End Sub
@@ -233,6 +232,7 @@ Public Class ATEAList : Inherits List(Of ATEA)
     Sub Open(ByRef fileName As String)
         'opens the file to be managed by rocketLauncher.exe
         frmMain.Timer1.Stop()
+        Dim theReader As IO.StreamReader = Nothing
         Try
             If IO.File.Exists(fileName) Then
                 ''load rl file
@@ -240,8 +240,6 @@ Public Class ATEAList : Inherits List(Of ATEA)
                 Dim lines As Integer = 0
                 Dim lineNumber As Integer
                 ' opens reads and pushes each line to the update array function
-                Dim theReader As IO.StreamReader
-
                 theReader = IO.File.OpenText(fileName)
 
 
@@ -352,9 +350,10 @@ Public Class ATEAList : Inherits List(Of ATEA)
         Catch
             'if it generates a file exception
             Try
-                ' On any failure while reading, an empty file is created at the path. If that
-                ' fails too, the error is shown.
-                IO.File.Create(fileName)
+                ' On any failure while reading, the reader is closed and an empty file is created
+                ' at the path. If that fails too, the error is shown.
+                If theReader IsNot Nothing Then theReader.Close()
+                IO.File.Create(fileName).Close()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Handled file exception")
             End Try
