@@ -153,7 +153,7 @@ Public Class Theme
                         If lst.Count = 2 And x < keys.Count Then
                             Try
                                 colors(keys(x)) = CInt(lst(1))
-                            Catch ex As InvalidCastException
+                            Catch ex As Exception
                                 ' x counts entries, not file lines, so this is the zero-based
                                 ' entry index.
                                 MsgBox("Line: " & x & " has incorrect values!", MsgBoxStyle.Critical, "ERROR!")
