@@ -17,7 +17,8 @@ Public Class Skinning
 
     ''' <summary>
     ''' Every group is optional. Each loop sits in its own Try, so a group passed as Nothing makes
-    ''' For Each throw and that group is skipped. A bad colour key or a component outside 0-255
+    ''' For Each throw and that group is skipped. The panel and panels groups share one loop, and
+    ''' either may be Nothing. A bad colour key or a component outside 0-255
     ''' stops only the rest of its own group, leaving earlier controls in that group recoloured and
     ''' later ones unchanged.
     ''' </summary>
@@ -114,7 +115,7 @@ Public Class Skinning
         Catch
         End Try
         Try
-            For Each i As Panel In panels
+            For Each i As Panel In If(panel, New Panel() {}).Concat(If(panels, New Panel() {}))
                 With i
                     .ForeColor = Color.FromArgb(themeColors._colours("lblFRed"), themeColors._colours("lblFGre"), themeColors._colours("lblFBlu"))
                     .BackColor = Color.FromArgb(themeColors._colours("lblBRed"), themeColors._colours("lblBGre"), themeColors._colours("lblBBlu"))
