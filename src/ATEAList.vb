@@ -262,29 +262,29 @@ Public Class ATEAList : Inherits List(Of ATEA)
                             Try
                                 ' Each schedule field is "value,flag", with the flag parsed as
                                 ' Boolean.
-                                Dim whichDaysSplit As String() = item(1).Split(",")
-                                Dim timeSplit As String() = item(2).Split(",")
-                                Dim whichTimesSplit As String() = item(3).Split(",")
-                                Dim timeState As String() = item(4).Split(",")
-                                Dim timesSplit As String() = item(5).Split(",")
-                                Dim daysSplit As String() = item(6).Split(",")
-                                Dim runMonthly As String() = item(7).Split(",")
+                                Dim sundaySplit As String() = item(1).Split(",")
+                                Dim mondaySplit As String() = item(2).Split(",")
+                                Dim tuesdaySplit As String() = item(3).Split(",")
+                                Dim wednesdaySplit As String() = item(4).Split(",")
+                                Dim thursdaySplit As String() = item(5).Split(",")
+                                Dim fridaySplit As String() = item(6).Split(",")
+                                Dim saturdaySplit As String() = item(7).Split(",")
 
                                 Dim temp As New List(Of String)
                                 With temp
-                                    .Add(whichDaysSplit(0))
-                                    .Add(timeSplit(0))
-                                    .Add(whichTimesSplit(0))
-                                    .Add(timeState(0))
-                                    .Add(timesSplit(0))
-                                    .Add(daysSplit(0))
-                                    .Add(runMonthly(0))
+                                    .Add(sundaySplit(0))
+                                    .Add(mondaySplit(0))
+                                    .Add(tuesdaySplit(0))
+                                    .Add(wednesdaySplit(0))
+                                    .Add(thursdaySplit(0))
+                                    .Add(fridaySplit(0))
+                                    .Add(saturdaySplit(0))
 
                                 End With
 
                                 ' Each pass overwrites result, so the following check depends on
-                                ' runMonthly(0) alone. When that value ends in AM or PM, tempTime
-                                ' stays the default SMTWTFS.
+                                ' saturdaySplit(0) alone. When that value ends in AM or PM,
+                                ' tempTime stays the default SMTWTFS.
                                 For Each s As String In temp
                                     If s.EndsWith("AM") = True Or s.EndsWith("PM") = True Then
                                         result = True
@@ -294,7 +294,7 @@ Public Class ATEAList : Inherits List(Of ATEA)
                                 Next
 
                                 If result = False Then
-                                    tempTime = New SMTWTFS(whichDaysSplit(0), timeSplit(0), whichTimesSplit(0), timeState(0), timesSplit(0), daysSplit(0), runMonthly(0), CType(whichDaysSplit(1), Boolean), CType(timeSplit(1), Boolean), CType(whichTimesSplit(1), Boolean), CType(timeState(1), Boolean), CType(timesSplit(1), Boolean), CType(daysSplit(1), Boolean), CType(runMonthly(1), Boolean))
+                                    tempTime = New SMTWTFS(sundaySplit(0), mondaySplit(0), tuesdaySplit(0), wednesdaySplit(0), thursdaySplit(0), fridaySplit(0), saturdaySplit(0), CType(sundaySplit(1), Boolean), CType(mondaySplit(1), Boolean), CType(tuesdaySplit(1), Boolean), CType(wednesdaySplit(1), Boolean), CType(thursdaySplit(1), Boolean), CType(fridaySplit(1), Boolean), CType(saturdaySplit(1), Boolean))
                                 End If
 
                             Catch
@@ -310,26 +310,26 @@ Public Class ATEAList : Inherits List(Of ATEA)
                             End Try
 
 
-                            Dim ip As Boolean
+                            Dim enabled As Boolean
                             If item.Count = 8 Then
-                                ip = True
+                                enabled = True
                             Else
-                                ip = CType(item(8), Boolean)
+                                enabled = CType(item(8), Boolean)
                             End If
 
 
-                            Dim ad As String
+                            Dim arguements As String
                             If item.Count < 9 Then
-                                ad = ""
+                                arguements = ""
                             Else
-                                ad = item(9)
+                                arguements = item(9)
                             End If
 
 
                             Try
                                 ' Entries from this file are never startup entries. A record that
                                 ' cannot be built or inserted is dropped without notice.
-                                Dim temp As New ATEA(item(0), ip, ad, tempTime, False)
+                                Dim temp As New ATEA(item(0), enabled, arguements, tempTime, False)
                                 updateArray(temp)
                             Catch
                             End Try
