@@ -130,7 +130,7 @@ Public Class ATEAList : Inherits List(Of ATEA)
                         If final.Count <> Nothing Then
 
                             'if there is a name then the basic rl functions are in limbo regardless.
-                            Dim app As String = final(0).Trim.Trim(CType("""", Char))
+                            Dim app As String = final(0).Trim.Trim(""""c)
 
                             Try
                                 Dim arguements As String = final(1)
@@ -401,11 +401,11 @@ Public Class ATEAList : Inherits List(Of ATEA)
 
                                 ' todaysTime must hold three ":"-separated integers, hour first,
                                 ' or the conversions below throw.
-                                Dim time As String() = p._time.todaysTime.Split(CType(":", Char))
+                                Dim time As String() = p._time.todaysTime.Split(":"c)
 
-                                If CType(tR, Integer) = CType(time(0).ToString, Integer) Then
-                                    If CType(tM, Integer) = CType(time(1).ToString, Integer) Then
-                                        If CType(tS, Integer) = CType(time(2).ToString, Integer) Then
+                                If CType(tR, Integer) = CType(time(0), Integer) Then
+                                    If CType(tM, Integer) = CType(time(1), Integer) Then
+                                        If CType(tS, Integer) = CType(time(2), Integer) Then
                                             ' execute the scheduled application.
                                             Try
                                                 Process.Start(p._application, p._arguements)
