@@ -104,16 +104,8 @@ Public Class ATEAList : Inherits List(Of ATEA)
 
         fileName = folderName + fileName
 
-        Try
-
-        Catch ex As Exception
-
-        End Try
-
-
         If IO.File.Exists(fileName) = True Then
             If My.Computer.FileSystem.GetFileInfo(fileName).Length = My.Settings.batchFileSize Then
-                Dim i As Integer = 0
                 sr = IO.File.OpenText(fileName) ' Open the batch file
 
                 ' For each line execute these items.
@@ -177,13 +169,6 @@ Public Class ATEAList : Inherits List(Of ATEA)
 
         fileName = folderName + fileName
 
-        Try
-
-        Catch
-
-        End Try
-
-
         'At this point the basics of the array have been built. We run through it and if any items are on startup we add them to a batch file to be executed.
 
         Try
@@ -237,7 +222,6 @@ Public Class ATEAList : Inherits List(Of ATEA)
             If IO.File.Exists(fileName) Then
                 ''load rl file
                 Me.Clear()
-                Dim lines As Integer = 0
                 Dim lineNumber As Integer
                 ' opens reads and pushes each line to the update array function
                 theReader = IO.File.OpenText(fileName)
@@ -333,8 +317,6 @@ Public Class ATEAList : Inherits List(Of ATEA)
                                 updateArray(temp)
                             Catch
                             End Try
-
-                            lines += 1
                         End If
                     Else
                         MsgBox("The record in line" & lineNumber & "is incomplete. The values will not be added.", MsgBoxStyle.Information)
