@@ -28,10 +28,10 @@ Public Class ATEAList : Inherits List(Of ATEA)
                     If CDate(p._time.todaysTime) < CDate(temp._time.todaysTime) Then
                         relativePosition += 1
                     ElseIf CDate(p._time.todaysTime) = CDate(temp._time.todaysTime) Then
-                        If p._application.ToString < temp._application.ToString Then
+                        If p._application < temp._application Then
                             relativePosition += 1
-                        ElseIf p._application.ToString = temp._application.ToString Then
-                            If p._arguements.ToString < temp._arguements.ToString Then
+                        ElseIf p._application = temp._application Then
+                            If p._arguements < temp._arguements Then
                                 relativePosition += 1
                             End If
                         End If
